@@ -1,0 +1,6 @@
+''' <summary>
+''' Partial class; buttons and layout come from the designer file.
+''' </summary>
+Public Class Licence
+
+End Class
