@@ -20,6 +20,11 @@ Public Class Class_protect
         testlicence()
     End Sub
     Sub supprime_licence()
+        Dim dico As Dictionary(Of String, String) = CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()
+        dico.Remove("Password")
+        dico.Remove("Username")
+        CFRCompliance.LoggedWatcher.Instance.SetLicenceSettings(dico)
+        testlicence()
     End Sub
     ' Nouvelle implémentation pour inhiber les messages d'information
     Sub affichemsg(message As String, titre As String)
