@@ -169,14 +169,4 @@ Public Class LaserTests
         Assert.Equal("laser1.rtf", extrait_nom_fichier("laser1.rtf"))
         Assert.Equal("", extrait_nom_fichier("C:\SIMDI\"))
     End Sub
-
-    Private Shared Function Compagnons() As IEnumerable(Of Process)
-        Return Process.GetProcesses().Where(Function(p)
-                                                Try
-                                                    Return File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("Ellipse II.exe")
-                                                Catch
-                                                    Return False
-                                                End Try
-                                            End Function).ToList()
-    End Function
 End Class

@@ -31,4 +31,31 @@ Module Outils
         minuterie.Dispose()
         Return vue
     End Function
+
+    ' Appelle une méthode privée d'une fenêtre, comme le fait son propre code.
+    Function Appeler(ByVal objet As Object, ByVal nom As String, ParamArray ByVal args As Object()) As Object
+        Return objet.GetType().GetMethod(nom, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(objet, args)
+    End Function
+
+    ' Fait défiler une barre comme l'utilisateur : type de défilement et valeur atteinte.
+    Sub Defiler(ByVal barre As ScrollBar, ByVal type As ScrollEventType, ByVal valeur As Integer)
+        If type = ScrollEventType.EndScroll Then barre.Value = valeur
+        Appeler(barre, "OnScroll", New ScrollEventArgs(type, valeur))
+    End Sub
+
+    ' La fenêtre ouverte de ce type (les fenêtres créées par New dans le code de la partie).
+    Function Ouverte(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ' Les processus du programme compagnon Ellipse II en cours.
+    Function Compagnons() As IEnumerable(Of Process)
+        Return Process.GetProcesses().Where(Function(p)
+                                                Try
+                                                    Return IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("Ellipse II.exe")
+                                                Catch
+                                                    Return False
+                                                End Try
+                                            End Function).ToList()
+    End Function
 End Module

@@ -339,7 +339,7 @@ L0:
     End Sub
 
     Private Sub AProposToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AProposToolStripMenuItem.Click
-        a_propos.Show()
+        Aproposde.Show()
     End Sub
 
     Private Sub InstallerLicenceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InstallerLicenceToolStripMenuItem.Click
