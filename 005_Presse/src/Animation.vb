@@ -72,7 +72,7 @@ L0:
         fixe_dispersion_Click(eventSender, eventArgs)
     End Sub
     Public Sub fixe_dispersion_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles fixe_dispersion.Click
-        Choix_dispersion.DefInstance.Show()
+        Choix_dispersion.Show()
     End Sub
 
     Private Sub Animation_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -190,7 +190,7 @@ L0:
         modèle_Click(eventSender, eventArgs)
     End Sub
     Public Sub modèle_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles modèle.Click
-        Choix_modèle.DefInstance.Show()
+        Choix_modèle.Show()
     End Sub
     Public Sub Quitter_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Quitter_Click(eventSender, eventArgs)
