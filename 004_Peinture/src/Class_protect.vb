@@ -32,6 +32,11 @@ Public Class Class_protect
 
 
     Public Sub supprime_licence()
+        Dim settings = CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()
+        settings.Remove("Password")
+        settings.Remove("Username")
+        CFRCompliance.LoggedWatcher.Instance.SetLicenceSettings(settings)
+        Me.testlicence()
     End Sub
 
     Public Sub affichemsg(ByVal message As String, ByVal titre As String)
