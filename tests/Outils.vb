@@ -11,8 +11,9 @@ Module Outils
         Return True
     End Function
 
-    ' Lance l'action ; la première fenêtre qui s'ouvre avec ce titre est fermée et son titre rendu.
-    Function FermerFenetre(ByVal titre As String, ByVal action As Action) As String
+    ' Lance l'action ; la première fenêtre qui s'ouvre avec ce titre est fermée, par son bouton
+    ' de ce texte s'il est donné, et son titre rendu.
+    Function FermerFenetre(ByVal titre As String, ByVal action As Action, Optional ByVal bouton As String = Nothing) As String
         Dim vue As String = Nothing
         Dim minuterie As New Timer With {.Interval = 50}
         AddHandler minuterie.Tick, Sub()
@@ -20,7 +21,8 @@ Module Outils
                                            If f.Visible AndAlso f.Text = titre Then
                                                vue = f.Text
                                                minuterie.Stop()
-                                               f.Close()
+                                               Dim b = f.Controls.OfType(Of Button)().FirstOrDefault(Function(c) c.Text.Replace("&", "") = bouton)
+                                               If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                                Exit For
                                            End If
                                        Next
@@ -31,6 +33,23 @@ Module Outils
         minuterie.Dispose()
         Return vue
     End Function
+
+    ' Tape un nombre dans une cellule d'une grille SourceGrid, comme l'utilisateur, puis Entrée.
+    Sub Saisir(ByVal grille As SourceGrid.Grid, ByVal ligne As Integer, ByVal colonne As Integer, ByVal texte As String)
+        grille.Selection.Focus(New SourceGrid.Position(ligne, colonne), True)
+        Appeler(grille, "OnKeyPress", New KeyPressEventArgs(texte(0)))
+        Dim editeur As TextBox = grille.Controls.OfType(Of TextBox)().Single()
+        editeur.Text = texte
+        Appeler(editeur, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ' Tape un texte dans une case d'un DataGridView et valide la saisie.
+    Sub SaisirCase(ByVal grille As DataGridView, ByVal colonne As Integer, ByVal ligne As Integer, ByVal texte As String)
+        grille.CurrentCell = grille(colonne, ligne)
+        grille.BeginEdit(True)
+        grille.EditingControl.Text = texte
+        grille.EndEdit()
+    End Sub
 
     ' Appelle une méthode privée d'une fenêtre, comme le fait son propre code.
     Function Appeler(ByVal objet As Object, ByVal nom As String, ParamArray ByVal args As Object()) As Object

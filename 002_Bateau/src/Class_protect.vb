@@ -1,7 +1,6 @@
 Imports El_protect
 Public Class Class_protect
     Inherits EllipseProtect
-    Property LoggedWatcher
     Public Sub testlicence()
         ' The product name is set before CheckLicence, which is passed this object.
         software = "SIMDI"
@@ -20,6 +19,11 @@ Public Class Class_protect
         testlicence()
     End Sub
     Public Sub supprime_licence()
+        Dim dico As Dictionary(Of String, String) = LoggedWatcher.Instance.GetLicenceSettings()
+        dico.Remove("Password")
+        dico.Remove("Username")
+        LoggedWatcher.Instance.SetLicenceSettings(dico)
+        testlicence()
     End Sub
     Public Sub affichemsg(ByVal message As String, ByVal titre As String)
     End Sub

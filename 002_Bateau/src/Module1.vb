@@ -80,7 +80,7 @@ Module Module1
     'tableau des coordonnées de la grille sur le bateau
     Public A() As Integer = {-10, 0, 10, 20, 30, 40, 50, 60, 70, 80, 90, 100, 110}
 
-    Public mot As String
+    Public mot As String = "correction"
     Public der_row As Short
     Public der_col As Short
 
@@ -117,7 +117,7 @@ Module Module1
     Public WithEvents F_assistance As New assistance
     Public WithEvents F_Fond As New Fond
     Public WithEvents F_paramètres As New Paramètres
-    Public WithEvents F_apropos As New Apropos
+    Public WithEvents F_apropos As New Aproposde
     Public WithEvents F_evop As New EVOP
     ''' <summary>
     ''' Each view is one shared object assigned to many cells, so changing it restyles all of them.

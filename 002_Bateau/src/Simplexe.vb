@@ -217,6 +217,7 @@ Public Class Simplexe
     ''' previous seabed.
     ''' </summary>
     Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged
+        If Not RadioButton1.Checked Then Exit Sub
         For i As Int16 = 0 To 12
             For j As Int16 = 0 To 12
                 Grille(i, j) = grille1(i, j)
@@ -229,6 +230,7 @@ Public Class Simplexe
 
 
     Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged
+        If Not RadioButton2.Checked Then Exit Sub
         For i As Int16 = 0 To 12
             For j As Int16 = 0 To 12
                 Grille(i, j) = grille2(i, j)

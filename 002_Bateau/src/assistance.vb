@@ -1,5 +1,4 @@
 Option Compare Text
-Imports System.Windows.Forms
 Imports System.Threading
 Imports SourceGrid
 Imports SourceGrid.Cells
