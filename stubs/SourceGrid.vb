@@ -91,6 +91,7 @@ Namespace SourceGrid
             End Get
             Set(ByVal value As Cells.Cell)
                 cellules(row, col) = value
+                If value IsNot Nothing Then value.Grille = Me
                 Invalidate()
             End Set
         End Property
@@ -205,7 +206,8 @@ End Namespace
 
 Namespace SourceGrid.Cells
     Public Class Cell
-        Public Property Value As Object
+        Private valeur As Object
+        Friend Grille As Grid
         Public Property View As New Views.Cell
         Public Property Editor As Editors.TextBoxNumeric
         Friend ReadOnly Controleurs As New List(Of Controllers.CustomEvents)
@@ -213,6 +215,17 @@ Namespace SourceGrid.Cells
         Public Sub New(ByVal value As Object)
             Me.Value = value
         End Sub
+
+        ' Une nouvelle valeur redessine la grille qui porte la cellule.
+        Public Property Value As Object
+            Get
+                Return valeur
+            End Get
+            Set(ByVal v As Object)
+                valeur = v
+                If Grille IsNot Nothing Then Grille.Invalidate()
+            End Set
+        End Property
 
         Public Sub AddController(ByVal controleur As Controllers.CustomEvents)
             Controleurs.Add(controleur)

@@ -27,8 +27,9 @@ Public Class PeintureTests
     End Function
 
     <Fact> Sub Demarrage_facteurs_initialises_et_demo()
-        Dim attendus() As Object = {Diluant, Temperature, Distance, Ouverture, Pression, Vitesse}
+        Dim attendus() As Decimal = {20, 20, 25, 0, 2, 2}
         For i As Integer = 0 To 5
+            Assert.Equal(attendus(i), Ecran.Facteurs(i).Value)
             Assert.Equal(CDec(Peinture.GLOBAL.Fact_etu(i).n1), Ecran.Facteurs(i).Minimum)
             Assert.Equal(CDec(Peinture.GLOBAL.Fact_etu(i).n2), Ecran.Facteurs(i).Maximum)
         Next
