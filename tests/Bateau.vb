@@ -270,13 +270,10 @@ Public Class BateauTests
     <Fact> Sub Licence_a_propos_quitter()
         Ecran.MenuItem9.PerformClick()
         Dim fen As Bateau.Fen_installation = Bateau.My.MyProject.Forms.Fen_installation
-        fen.UserTxtBox.Text = "client"
-        fen.PwdTxtBox.Text = "secret"
-        fen.Button_new.PerformClick()
-        Assert.Equal("client", CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()("Username"))
+        Installer(fen.UserTxtBox, fen.PwdTxtBox, fen.Button_new)
         Assert.True(Demo)
         Ecran.MenuItem10.PerformClick()
-        Assert.False(CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings().ContainsKey("Username"))
+        VerifierLicenceSupprimee()
         fen.Close()
         Ecran.MenuItem4.PerformClick()
         Assert.Contains(Titre, F_apropos.Texte.Text)

@@ -98,27 +98,16 @@ Public Class LaserTests
     <Fact> Sub Installer_puis_supprimer_la_licence()
         Dim fen As Laser.fen_installation = Laser.My.MyProject.Forms.fen_installation
         fen.Show()
-        fen.UserTxtBox.Text = "client"
-        fen.PwdTxtBox.Text = "secret"
-        fen.Button_new.PerformClick()
-        Dim dico = CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()
-        Assert.Equal("client", dico("Username"))
-        Assert.NotEqual("secret", dico("Password"))
-        Assert.NotEmpty(dico("Password"))
+        Installer(fen.UserTxtBox, fen.PwdTxtBox, fen.Button_new)
+        Assert.NotEmpty(CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()("Password"))
         Assert.True(Demo)
         Assert.False(F.En_Marche.Enabled)
         F.MenuItem3.PerformClick()
-        dico = CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()
-        Assert.False(dico.ContainsKey("Username"))
-        Assert.False(dico.ContainsKey("Password"))
+        VerifierLicenceSupprimee()
     End Sub
 
     <Fact> Sub Ixsato_lance_le_compagnon_ou_previent()
-        F.Ellipse.PerformClick()
-        Assert.True(Attendre(Function() Compagnons().Any()))
-        For Each p In Compagnons() : p.Kill() : Next
-        Environment.CurrentDirectory = Path.GetTempPath()
-        Assert.Equal("Fichier introuvable", FermerFenetre("Fichier introuvable", AddressOf F.Ellipse.PerformClick))
+        CompagnonLanceOuPrevient(AddressOf F.Ellipse.PerformClick)
     End Sub
 
     <Fact> Sub A_propos_et_Quitter()

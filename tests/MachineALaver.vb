@@ -117,25 +117,16 @@ Public Class MachineALaverTests
     End Sub
 
     <Fact> Sub Ixsato_lance_le_compagnon_ou_previent()
-        F.EllipseToolStripMenuItem.PerformClick()
-        Assert.True(Attendre(Function() Compagnons().Any()))
-        For Each p In Compagnons() : p.Kill() : Next
-        Environment.CurrentDirectory = Path.GetTempPath()
-        Assert.Equal("Fichier introuvable", FermerFenetre("Fichier introuvable", AddressOf F.EllipseToolStripMenuItem.PerformClick))
+        CompagnonLanceOuPrevient(AddressOf F.EllipseToolStripMenuItem.PerformClick)
     End Sub
 
     <Fact> Sub Licence_a_propos_quitter()
         F.InstallerLicenceToolStripMenuItem.PerformClick()
         Dim fen As machine_a_laver.Fen_installation = machine_a_laver.My.MyProject.Forms.Fen_installation
-        fen.UserTxtBox.Text = "client"
-        fen.PwdTxtBox.Text = "secret"
-        fen.Button_new.PerformClick()
-        Dim dico = CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()
-        Assert.Equal("client", dico("Username"))
-        Assert.NotEqual("secret", dico("Password"))
+        Installer(fen.UserTxtBox, fen.PwdTxtBox, fen.Button_new)
         Assert.DoesNotContain("SIMDI PE", F.Text)
         F.SupprimerLicenceToolStripMenuItem.PerformClick()
-        Assert.False(CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings().ContainsKey("Username"))
+        VerifierLicenceSupprimee()
         fen.Close()
         F.AProposToolStripMenuItem.PerformClick()
         Assert.Contains(Titre, machine_a_laver.My.MyProject.Forms.Aproposde.Texte.Text)

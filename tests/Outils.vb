@@ -1,4 +1,5 @@
 ' Aides des tests : faire tourner la boucle de messages et répondre aux fenêtres modales.
+Imports Xunit
 Module Outils
     ' Traite les messages jusqu'à ce que la condition soit vraie, au plus quelques secondes.
     Function Attendre(ByVal condition As Func(Of Boolean), Optional ByVal secondes As Integer = 10) As Boolean
@@ -66,6 +67,32 @@ Module Outils
     Function Ouverte(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
+
+    ' Le menu Ixsato lance le compagnon depuis le dossier de la partie ; ailleurs, il prévient.
+    Sub CompagnonLanceOuPrevient(ByVal lancer As Action)
+        lancer()
+        Assert.True(Attendre(Function() Compagnons().Any()))
+        For Each p In Compagnons() : p.Kill() : Next
+        Environment.CurrentDirectory = IO.Path.GetTempPath()
+        Assert.Equal("Fichier introuvable", FermerFenetre("Fichier introuvable", lancer))
+    End Sub
+
+    ' Installe une licence par la fenêtre d'installation : nom gardé, mot de passe chiffré.
+    Sub Installer(ByVal utilisateur As TextBox, ByVal motDePasse As TextBox, ByVal bouton As Button)
+        utilisateur.Text = "client"
+        motDePasse.Text = "secret"
+        bouton.PerformClick()
+        Dim dico = CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()
+        Assert.Equal("client", dico("Username"))
+        Assert.NotEqual("secret", dico("Password"))
+    End Sub
+
+    ' Après Supprimer licence, ni nom ni mot de passe ne restent enregistrés.
+    Sub VerifierLicenceSupprimee()
+        Dim dico = CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()
+        Assert.False(dico.ContainsKey("Username"))
+        Assert.False(dico.ContainsKey("Password"))
+    End Sub
 
     ' Les processus du programme compagnon Ellipse II en cours.
     Function Compagnons() As IEnumerable(Of Process)

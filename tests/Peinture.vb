@@ -131,14 +131,11 @@ Public Class PeintureTests
         lic.Button_new.PerformClick()
         Dim fen As Peinture.Fen_installation = Peinture.My.MyProject.Forms.Fen_installation
         Assert.True(fen.Visible)
-        fen.UserTxtBox.Text = "client"
-        fen.PwdTxtBox.Text = "secret"
-        fen.Button_new.PerformClick()
-        Assert.Equal("client", CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()("Username"))
+        Installer(fen.UserTxtBox, fen.PwdTxtBox, fen.Button_new)
         Assert.True(Demo)
         fen.Close()
         lic.Button2.PerformClick()
-        Assert.False(CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings().ContainsKey("Password"))
+        VerifierLicenceSupprimee()
         lic.Close()
         Ecran.Apropos.PerformClick()
         Assert.Contains(Titre, Peinture.My.MyProject.Forms.Aproposde.Texte.Text)

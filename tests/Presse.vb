@@ -112,23 +112,16 @@ Public Class PresseTests
     End Sub
 
     <Fact> Sub Ixsato_lance_le_compagnon_ou_previent()
-        Ecran.ellipse.PerformClick()
-        Assert.True(Attendre(Function() Compagnons().Any()))
-        For Each p In Compagnons() : p.Kill() : Next
-        Environment.CurrentDirectory = Path.GetTempPath()
-        Assert.Equal("Fichier introuvable", FermerFenetre("Fichier introuvable", AddressOf Ecran.ellipse.PerformClick))
+        CompagnonLanceOuPrevient(AddressOf Ecran.ellipse.PerformClick)
     End Sub
 
     <Fact> Sub Licence_a_propos_quitter()
         Ecran.MenuItem2.PerformClick()
         Dim fen As Presse.Fen_installation = Presse.My.MyProject.Forms.Fen_installation
-        fen.UserTxtBox.Text = "client"
-        fen.PwdTxtBox.Text = "secret"
-        fen.Button_new.PerformClick()
-        Assert.Equal("client", CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings()("Username"))
+        Installer(fen.UserTxtBox, fen.PwdTxtBox, fen.Button_new)
         Assert.True(Demo)
         Ecran.MenuItem3.PerformClick()
-        Assert.False(CFRCompliance.LoggedWatcher.Instance.GetLicenceSettings().ContainsKey("Username"))
+        VerifierLicenceSupprimee()
         fen.Close()
         Ecran.apropos.PerformClick()
         Assert.Contains(Titre, Presse.My.MyProject.Forms.Aproposde.Texte.Text)
