@@ -78,6 +78,9 @@ Public Class BateauTests
     <Fact> Sub Creer_modifier_le_fond()
         Ecran.MenuItem2.PerformClick()
         Assert.True(F_Fond.Visible)
+        ' Un clic sur l'en-tête d'une colonne ne trie pas : chaque case reste à sa place.
+        Dim r As Rectangle = F_Fond.Cases.GetCellDisplayRectangle(6, -1, False)
+        Appeler(F_Fond.Cases, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0))
         Assert.Equal(CStr(grille1(6, 6)), CStr(F_Fond.Cases(6, 6).Value))
         SaisirCase(F_Fond.Cases, 6, 6, "200")
         Assert.Equal(200, Grille(6, 6))
@@ -158,6 +161,9 @@ Public Class BateauTests
         Assert.Equal(CSng(p), Surface(f)(25, 25, 2))
         f.Invoke(Sub() f.Close())
         Assert.True(Attendre(Function() Not trdBool1))
+        Dim n As Integer = nb
+        Ecran.Mesure.PerformClick()
+        Assert.Equal(n + 1, nb)
     End Sub
 
     <Fact> Sub Estimation_des_cases_non_explorees()
@@ -190,7 +196,7 @@ Public Class BateauTests
 
     <Fact> Sub EVOP_plan_classement_evolution_et_validation()
         maximiser = True
-        Ecran.RadioButton1.Checked = True
+        Ecran.RadioButton2.Checked = True : Ecran.RadioButton1.Checked = True
         Ecran.MenuItem5.PerformClick()
         Dim ev As Bateau.EVOP = F_evop
         SaisirCase(ev.Grid1, 1, 0, "50") : SaisirCase(ev.Grid1, 2, 0, "50")
@@ -203,6 +209,9 @@ Public Class BateauTests
             Saisir(ev.Grid2, i, 3, resultats(i - 1))
         Next
         Assert.Equal("NWNNB", Ordres(ev.Grid2, 5))
+        ' Sans aucun sondage, chaque point proposé est à réaliser.
+        ev.classique.PerformClick()
+        Assert.All(Enumerable.Range(1, 5), Sub(i) Assert.Equal("à réaliser", ev.Grid3(i, 3).Value))
         ' Un point déjà sondé du nouveau plan reprend sa mesure.
         Dim mesure As Integer = Sonder(55, 65)
         ev.classique.PerformClick()
@@ -221,6 +230,10 @@ Public Class BateauTests
         Assert.Equal(CDbl(mesure), CDbl(ev.Grid2(3, 3).Value))
         Assert.Equal("", ev.Grid2(1, 3).Value)
         Assert.Equal("", ev.Grid3(1, 1).Value)
+        ' L'autre fond efface les sondages : la mesure d'avant n'est plus reprise.
+        Ecran.RadioButton2.Checked = True
+        ev.autre_pts.PerformClick()
+        Assert.Equal("à réaliser", ev.Grid3(3, 3).Value)
         ev.Close()
     End Sub
 

@@ -417,7 +417,7 @@ Public Class EVOP
             For i = 0 To 4
                 ' A result is reused only when both coordinates exactly equal a row of tableau,
                 ' with no tolerance. Otherwise 999999999 marks the point as still to be measured.
-                ' When nb is zero the loop does not run, and column 3 keeps its earlier value.
+                nouve_essais1(i, 3) = 999999999
                 For l = 1 To nb
                     ok = True
                     For j = 1 To .k
@@ -490,6 +490,7 @@ Public Class EVOP
             Next i
 
             For i = 0 To 4
+                nouve_essais1(i, 3) = 999999999
                 For l = 1 To nb
                     ok = True
                     For j = 1 To .k

@@ -13,6 +13,7 @@ Public Class Fond
             Cases.Rows(i).HeaderCell.Value = CStr(A(i))
             Cases.Columns(i).HeaderText = CStr(A(i))
             Cases.Columns(i).Width = 40
+            Cases.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
         Next
         Controls.Add(Cases)
     End Sub

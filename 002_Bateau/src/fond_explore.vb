@@ -5,17 +5,6 @@ Imports System.ComponentModel
 Public Class fond_explore
     Dim land(,,) As Single
 
-    ''' <summary>
-    ''' Cancelling the close and hiding keeps this form instance alive so it can be shown again; the
-    ''' surface is rebuilt on every activation.
-    ''' </summary>
-    Private Sub fond_explore_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-
-        e.Cancel = True
-        Me.Hide()
-
-    End Sub
-
     Private Sub fond_explore_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
         Dim coordx(50), coordy(50) As Object
