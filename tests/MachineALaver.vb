@@ -102,7 +102,7 @@ Public Class MachineALaverTests
 
     <Fact> Sub Nom_de_fichier_sans_chemin()
         Assert.Equal("MaL.rtf", extrait_nom_fichier("C:\SIMDI\MaL.rtf"))
-        Assert.Null(extrait_nom_fichier("MaL.rtf"))
+        Assert.Equal("MaL.rtf", extrait_nom_fichier("MaL.rtf"))
     End Sub
 
     <Fact> Sub Mise_en_situation()
@@ -112,7 +112,9 @@ Public Class MachineALaverTests
         s.QuitterToolStripMenuItem.PerformClick()
         Environment.CurrentDirectory = Path.GetTempPath()
         Dim autre As New machine_a_laver.situation
-        Assert.Equal("Ficher MaL.rtf introuvable, préciser le chemin", FermerFenetre("Ficher MaL.rtf introuvable, préciser le chemin", AddressOf autre.Show))
+        Dim chemin As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MaL.rtf")
+        Assert.Equal("Ficher MaL.rtf introuvable, préciser le chemin", FermerFenetre("Ficher MaL.rtf introuvable, préciser le chemin", AddressOf autre.Show, "Open", chemin))
+        Assert.Contains("1300", autre.Texte.Text)
         autre.Close()
     End Sub
 

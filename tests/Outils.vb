@@ -13,8 +13,9 @@ Module Outils
     End Function
 
     ' Lance l'action ; la première fenêtre qui s'ouvre avec ce titre est fermée, par son bouton
-    ' de ce texte s'il est donné, et son titre rendu.
-    Function FermerFenetre(ByVal titre As String, ByVal action As Action, Optional ByVal bouton As String = Nothing) As String
+    ' de ce texte s'il est donné (après avoir tapé saisie dans le nom de fichier d'un dialogue),
+    ' et son titre rendu.
+    Function FermerFenetre(ByVal titre As String, ByVal action As Action, Optional ByVal bouton As String = Nothing, Optional ByVal saisie As String = Nothing) As String
         Dim vue As String = Nothing
         Dim minuterie As New Timer With {.Interval = 50}
         AddHandler minuterie.Tick, Sub()
@@ -22,6 +23,7 @@ Module Outils
                                            If f.Visible AndAlso f.Text = titre Then
                                                vue = f.Text
                                                minuterie.Stop()
+                                               If saisie IsNot Nothing Then f.Controls.OfType(Of ComboBox)().ElementAt(1).Text = saisie
                                                Dim b = f.Controls.OfType(Of Button)().FirstOrDefault(Function(c) c.Text.Replace("&", "") = bouton)
                                                If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                                Exit For

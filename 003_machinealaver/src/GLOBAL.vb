@@ -63,13 +63,12 @@ Module [GLOBAL]
         'avec son extension
         Dim ret As String
         Dim n As Short
-        ' With no backslash the scan reaches position 0, where Mid raises an error, so the
-        ' function returns Nothing; empty text and text too long for a Short index end the same
-        ' way.
+        ' With no backslash the scan stops at position 0 and the whole text is returned; text
+        ' too long for a Short index raises an error, so the function returns Nothing.
         On Error GoTo L0
         ret = ""
         n = Len(Text)
-        Do While Mid(Text, n, 1) <> "\"
+        Do While n > 0 AndAlso Mid(Text, n, 1) <> "\"
             ret = Mid(Text, n, 1) & ret
             n = n - 1
         Loop
