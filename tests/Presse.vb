@@ -56,11 +56,15 @@ Public Class PresseTests
         Dim mesure As Presse.Wmesure = Presse.My.MyProject.Forms.Wmesure
         Assert.Equal(2, mesure.Liste.Items.Count)
         Assert.Contains(Format(retraits(1), "00.00"), mesure.Liste.Items(1).ToString())
-        mesure.Close()
         ' Au-delà de deux pièces, la démonstration s'arrête avec son message.
+        Ecran.NumericEdit.Value = 3
         Assert.Equal("SIMDI 2006", FermerFenetre("SIMDI 2006", Sub() Injecter()))
-        Assert.Equal("4", Ecran.NB_essai.Text)
+        Assert.Equal("5", Ecran.NB_essai.Text)
         Assert.False(Ecran.Marche.Enabled)
+        ' La fenêtre de mesure restée ouverte montre les pièces de la dernière injection.
+        Ecran.Button1.PerformClick()
+        Assert.Equal(3, mesure.Liste.Items.Count)
+        mesure.Close()
         Ecran.Marche.Enabled = True
         Ecran.NumericEdit.Value = 1
     End Sub

@@ -270,6 +270,7 @@ L0:
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Wmesure.Remplir()
         Wmesure.Show()
     End Sub
 

@@ -12,7 +12,7 @@ Public Class Wmesure
         Controls.Add(Liste)
     End Sub
 
-    Private Sub Wmesure_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+    Public Sub Remplir()
         Liste.Items.Clear()
         If retraits Is Nothing Then Exit Sub
         For i As Integer = 0 To retraits.Length - 1
