@@ -54,6 +54,9 @@ Public Class BateauTests
         Appeler(Ecran.zone, "OnDragDrop", New DragEventArgs(New DataObject(Ecran.Bateau1), 0, ecranZone.X, ecranZone.Y, DragDropEffects.Move, DragDropEffects.Move))
         Assert.Equal(25, Ecran.AscenH.Value)
         Assert.Equal("25", Ecran.TextH.Text)
+        ' Déposé sur le bord haut de la zone, le bateau reste dans 0..100.
+        Appeler(Ecran.zone, "OnDragDrop", New DragEventArgs(New DataObject(Ecran.Bateau1), 0, ecranZone.X, Ecran.zone.Top + Ecran.Top, DragDropEffects.Move, DragDropEffects.Move))
+        Assert.Equal(100, Ecran.ascenV.Value)
     End Sub
 
     <Fact> Sub Mesure_releve_la_profondeur_du_fond()
@@ -93,13 +96,17 @@ Public Class BateauTests
 
     <Fact> Sub Enregistrer_puis_ouvrir_un_fond()
         Dim fichier As String = Path.Combine(Path.GetTempPath(), "fond_essai.sim")
+        File.Delete(fichier)
         Ecran.RadioButton2.Checked = True
         Ecran.SaveFileDialog.FileName = fichier
-        FermerFenetre("Choisir le nom du fichier", AddressOf Ecran.Menu_enregistrer.PerformClick)
+        FermerFenetre("Choisir le nom du fichier", AddressOf Ecran.Menu_enregistrer.PerformClick, "Save")
         Assert.Equal(169, File.ReadAllLines(fichier).Length)
+        ' Annuler n'écrit pas le fond 1 sur le fichier choisi avant.
         Ecran.RadioButton1.Checked = True
+        FermerFenetre("Choisir le nom du fichier", AddressOf Ecran.Menu_enregistrer.PerformClick, "Cancel")
+        Assert.Equal(CStr(grille2(0, 0)), File.ReadAllLines(fichier)(0))
         Ecran.OpenFileDialog.FileName = fichier
-        FermerFenetre("Choisir le nom du fichier", AddressOf Ecran.Menu_ouvrir.PerformClick)
+        FermerFenetre("Choisir le nom du fichier", AddressOf Ecran.Menu_ouvrir.PerformClick, "Open")
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         Assert.Equal(3S, NGrille)
         Assert.True(Ecran.RadioButton3.Checked)
@@ -108,11 +115,22 @@ Public Class BateauTests
                 Assert.Equal(grille2(i, j), Grille(i, j))
             Next
         Next
+        ' Annuler ne rouvre pas le fichier ouvert avant.
+        Ecran.RadioButton1.Checked = True
+        FermerFenetre("Choisir le nom du fichier", AddressOf Ecran.Menu_ouvrir.PerformClick, "Cancel")
+        Assert.Equal(1S, NGrille)
+        Assert.Equal(grille1(6, 6), Grille(6, 6))
     End Sub
 
     <Fact> Sub Parametres_sigma()
+        ' Sous une culture à virgule décimale, sigma s'affiche et se relit sans perdre sa fraction.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        sigma = 1.5
         Ecran.MenuItem3.PerformClick()
-        Assert.True(Attendre(Function() F_paramètres.TextBox1.Text = CStr(0.5)))
+        Assert.True(Attendre(Function() F_paramètres.TextBox1.Text = "1.5"))
+        Threading.Thread.CurrentThread.CurrentCulture = culture
+        Assert.Equal(1.5, sigma)
         For Each cas In {New With {.texte = "2", .sigma = 2.0}, New With {.texte = "0", .sigma = 0.5}, New With {.texte = "-1", .sigma = 0.5}, New With {.texte = "abc", .sigma = 0.5}}
             F_paramètres.TextBox1.Text = cas.texte
             Assert.Equal(cas.sigma, sigma)
@@ -158,7 +176,7 @@ Public Class BateauTests
         Dim p As Integer = Sonder(50, 50)
         Ecran.Vue_3D_explor.PerformClick()
         Dim f = Fenetre3D(Of Bateau.fond_explore)()
-        Assert.Equal(CSng(p), Surface(f)(25, 25, 2))
+        Assert.Equal({50.0F, 50.0F, CSng(p)}, {Surface(f)(25, 25, 0), Surface(f)(25, 25, 1), Surface(f)(25, 25, 2)})
         f.Invoke(Sub() f.Close())
         Assert.True(Attendre(Function() Not trdBool1))
         Dim n As Integer = nb
@@ -204,7 +222,7 @@ Public Class BateauTests
         ev.génération.PerformClick()
         Assert.Equal({50.0, 45.0, 45.0, 55.0, 55.0}, Enumerable.Range(1, 5).Select(Function(i) CDbl(ev.Grid2(i, 1).Value)))
         Assert.Equal({50.0, 45.0, 55.0, 45.0, 55.0}, Enumerable.Range(1, 5).Select(Function(i) CDbl(ev.Grid2(i, 2).Value)))
-        Dim resultats() As String = {"3", "1", "2", "4", "9"}
+        Dim resultats() As String = {"3", "1", "2", "400", "900"}
         For i As Integer = 1 To 5
             Saisir(ev.Grid2, i, 3, resultats(i - 1))
         Next
@@ -230,14 +248,25 @@ Public Class BateauTests
         Assert.Equal(CDbl(mesure), CDbl(ev.Grid2(3, 3).Value))
         Assert.Equal("", ev.Grid2(1, 3).Value)
         Assert.Equal("", ev.Grid3(1, 1).Value)
+        ' Seul le point mesuré du plan validé guide l'évolution suivante.
+        ev.classique.PerformClick()
+        Assert.Equal({50.0, 70.0}, {CDbl(ev.Grid3(1, 1).Value), CDbl(ev.Grid3(1, 2).Value)})
         ' L'autre fond efface les sondages : la mesure d'avant n'est plus reprise.
         Ecran.RadioButton2.Checked = True
         ev.autre_pts.PerformClick()
         Assert.Equal("à réaliser", ev.Grid3(3, 3).Value)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        SaisirCase(ev.Grid1, 1, 1, "2,5")
+        Threading.Thread.CurrentThread.CurrentCulture = culture
+        Assert.Equal(2.5, evop1.pas(1))
         ev.Close()
     End Sub
 
     <Fact> Sub Simplex_points_classement_reflexion_contraction_validation()
+        ' Sous une culture à virgule décimale : les résultats validés gardent leur fraction.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
         Dim s As Bateau.assistance = Bateau.My.MyProject.Forms.assistance
         Ecran.MenuItem6.PerformClick()
         s.RadioButton2.Checked = True
@@ -245,8 +274,8 @@ Public Class BateauTests
         SaisirCase(s.Grid1, 1, 1, "1") : SaisirCase(s.Grid1, 2, 1, "1")
         s.génération.PerformClick()
         Dim a As Double = (Math.Sqrt(3) + 1) / (2 * Math.Sqrt(2)), b As Double = (Math.Sqrt(3) - 1) / (2 * Math.Sqrt(2))
-        Assert.Equal({"0.00", a.ToString("0.00"), b.ToString("0.00")}, Enumerable.Range(1, 3).Select(Function(i) CStr(s.Grid2(i, 1).Value)))
-        Saisir(s.Grid2, 1, 3, "1") : Saisir(s.Grid2, 2, 3, "2") : Saisir(s.Grid2, 3, 3, "3")
+        Assert.Equal({0.0.ToString("0.00"), a.ToString("0.00"), b.ToString("0.00")}, Enumerable.Range(1, 3).Select(Function(i) CStr(s.Grid2(i, 1).Value)))
+        Saisir(s.Grid2, 1, 3, "1") : Saisir(s.Grid2, 2, 3, "2,4") : Saisir(s.Grid2, 3, 3, "2,6")
         Assert.Equal("WNB", Ordres(s.Grid2, 3))
         s.classique.PerformClick()
         Dim c As Double = (a + b) / 2
@@ -263,6 +292,12 @@ Public Class BateauTests
         s.RadioButton1.Checked = True
         Saisir(s.Grid2, 3, 3, "2.5")
         Assert.Equal("WBN", Ordres(s.Grid2, 3))
+        ' Départ et pas tapés avec la virgule, relus aussi d'un bloc.
+        SaisirCase(s.Grid1, 1, 1, "0,5")
+        Assert.Equal(0.5, simp.pas(1))
+        s.interprete_grid1()
+        Threading.Thread.CurrentThread.CurrentCulture = culture
+        Assert.Equal({0.0, 0.0, 0.5, 1.0}, {simp.départ(1), simp.départ(2), simp.pas(1), simp.pas(2)})
         s.RadioButton2.Checked = True
         s.Close()
     End Sub

@@ -168,6 +168,7 @@ Public Class EVOP
         Try
             'seulement  le . sera reconnu comme point decimal ; donc ne traite que les Double (isNumeric traite aussi les entiers)
             Dim l_TextBox As DataGridViewTextBoxEditingControl = e.Control
+            RemoveHandler l_TextBox.KeyPress, AddressOf Me.EditingControl_KeyPress
             AddHandler l_TextBox.KeyPress, AddressOf Me.EditingControl_KeyPress
 
         Catch ex As Exception
@@ -192,7 +193,7 @@ Public Class EVOP
         j = e.ColumnIndex
         ' Val gives 0 for empty text. Row 0 sets the start point and row 1 the step. The grid
         ' column is used as the factor index: column 1 for X and column 2 for Y.
-        n = Val(Grid1(j, i).Value)
+        n = Val(Replace(Grid1(j, i).Value, ",", "."))
         Select Case i
             Case 0
                 evop1.départ(j) = n
@@ -462,6 +463,7 @@ Public Class EVOP
                     .essais(i, j) = nouve_essais1(i, j)
                 Else
                     Grid2(i + 1, 3).Value = ""
+                    .essais(i, j) = 0
                 End If
                 ' j is still 3, so this clears the result cell of Grid3.
                 Grid3(i + 1, j).Value = ""

@@ -168,11 +168,12 @@ Module Module1
         Dim v As Double
         Dim r As Double = 5
         Dim r1, r2 As Double
+        Static amorce As Boolean
         While Math.Abs(r) > 3
-            Randomize()
+            If Not amorce Then Randomize() : amorce = True
             r1 = Rnd()
             r2 = Rnd()
-            r = Math.Sqrt(-2 * Math.Log(r1)) * Math.Cos(360 * r2)
+            r = Math.Sqrt(-2 * Math.Log(r1)) * Math.Cos(2 * Math.PI * r2)
         End While
         v = r * ecartype
         Return v
@@ -275,11 +276,11 @@ Module Module1
         End If
 
 
-        If KeyAscii = 46 And Mid(Str(Val("1.1")), 2, 1) = "," Then KeyAscii = 44
+        If KeyAscii = 46 And Mid(CStr(1.1), 2, 1) = "," Then KeyAscii = 44
 
-        ' Only digits, '+', '-' and '.' are appended. Any other key, backspace included, leaves
+        ' Only digits, '+', '-', '.' and ',' are appended. Any other key, backspace included, leaves
         ' Chain unchanged.
-        If (KeyAscii < 58 And KeyAscii > 47) Or KeyAscii = 43 Or KeyAscii = 45 Or KeyAscii = 46 Then
+        If (KeyAscii < 58 And KeyAscii > 47) Or KeyAscii = 43 Or KeyAscii = 45 Or KeyAscii = 46 Or KeyAscii = 44 Then
             Chain = Chain & Chr(KeyAscii)
         End If
 

@@ -6,7 +6,7 @@ Public Class Paramètres
     End Sub
 
     Private Sub Paramètres_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
-        TextBox1.Text = sigma
+        TextBox1.Text = sigma.ToString(Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     ''' <summary>

@@ -148,8 +148,8 @@ Public Class Simplexe
     ''' back.
     ''' </summary>
     Private Sub Mesure_Click(sender As Object, e As EventArgs) Handles Mesure.Click
+        If Not Timer1.Enabled Then switch_bateau()
         Timer1.Enabled = True
-        switch_bateau()
         ' Soundings are stored from row 1 up to nb: column 1 holds x, column 2 holds y, and column
         ' 3 holds the integer depth.
         nb = nb + 1
@@ -255,6 +255,8 @@ Public Class Simplexe
         ' before scaling to the 0–100 range.
         X1 = Int(100 / Largeur * (e.X - zone.Left - ActiveForm.Left))
         Y1 = 105 - Int(100 / Hauteur * (e.Y - zone.Top - ActiveForm.Top))
+        X1 = Math.Min(Math.Max(X1, 0), 100)
+        Y1 = Math.Min(Math.Max(Y1, 0), 100)
         position_bateau(X1, Y1)
         AscenH.Value = X1
         ascenV.Value = Y1
@@ -303,7 +305,7 @@ Public Class Simplexe
         With SaveFileDialog
             .Title = "Choisir le nom du fichier"
             .Filter = "(*.sim)|*.sim"
-            .ShowDialog()
+            If .ShowDialog() <> DialogResult.OK Then Exit Sub
         End With
         If SaveFileDialog.FileName = "" Then Exit Sub
         Dim var_t As String
@@ -331,7 +333,7 @@ Public Class Simplexe
         With OpenFileDialog
             .Title = "Choisir le nom du fichier"
             .Filter = "(*.sim)|*.sim"
-            .ShowDialog()
+            If .ShowDialog() <> DialogResult.OK Then Exit Sub
         End With
         If OpenFileDialog.FileName = "" Then Exit Sub
         Dim var_t As String

@@ -136,6 +136,7 @@ Public Class assistance
         ' get no key handling.
         Try
             Dim tb As DataGridViewTextBoxEditingControl = e.Control
+            RemoveHandler tb.KeyPress, AddressOf Me.EditingControl_KeyPress
             AddHandler tb.KeyPress, AddressOf Me.EditingControl_KeyPress
         Catch ex As Exception
             ' Fail quietly
@@ -157,7 +158,7 @@ Public Class assistance
         Dim j As Int16 = e.ColumnIndex
         ' Row 0 holds the starting point and row 1 the step. Column index j (1 = X, 2 = Y) is used
         ' directly as the coordinate index.
-        Dim changement As Double = Val(Grid1(j, i).Value)
+        Dim changement As Double = Val(Replace(Grid1(j, i).Value, ",", "."))
         Select Case i
             Case 0
                 simp.départ(j) = changement
@@ -171,8 +172,8 @@ Public Class assistance
         Dim j As Int16
         With simp
             For j = 1 To .k
-                .départ(j) = Val(Grid1(1, j).Value)
-                .pas(j) = Val(Grid1(2, j).Value)
+                .départ(j) = Val(Replace(Grid1(j, 0).Value, ",", "."))
+                .pas(j) = Val(Replace(Grid1(j, 1).Value, ",", "."))
             Next
         End With
     End Sub
@@ -187,7 +188,7 @@ Public Class assistance
         With simp
             ' An empty result cell is read by Val as 0 and ranked like a measured 0.
             For i = 1 To .k + 1
-                .essais(i - 1, .k + 1) = Val(Grid2(i, .k + 1).Value)
+                .essais(i - 1, .k + 1) = Val(Replace(Grid2(i, .k + 1).Value, ",", "."))
             Next
             ' Sentinels: a result beyond ±9999999999999 is never picked as min or max.
             min = 9999999999999.0#

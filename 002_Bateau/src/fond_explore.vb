@@ -97,8 +97,8 @@ Public Class fond_explore
 
         For i = 0 To Nx
             For j = 0 To Ny
-                land(i, j, 0) = i
-                land(i, j, 1) = j
+                land(i, j, 0) = coordx(i)
+                land(i, j, 1) = coordy(j)
                 land(i, j, 2) = prof(i, j)
             Next
         Next

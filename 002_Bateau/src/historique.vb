@@ -29,7 +29,7 @@ Public Class historique
                 Grid(i, 2) = New SourceGrid.Cells.ColumnHeader(tableau(i, 2))
                 Grid(i, 3) = New SourceGrid.Cells.ColumnHeader(tableau(i, 3))
                 Grid(i, 3).View = green
-                For j = 0 To 3
+                For j = 1 To 2
                     Grid(i, j).View = blanc
                 Next
             Next
