@@ -118,6 +118,17 @@ Public Class MachineALaverTests
         autre.Close()
     End Sub
 
+    ' Sans PlanTaguchi.exe à côté : annuler ne lance rien, le chemin choisi est lancé tel quel.
+    <Fact> Sub Plan_Taguchi_introuvable_lance_le_chemin_choisi()
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Dim titre As String = "Ficher ""PlanTaguchi.exe"" introuvable, préciser le chemin"
+        Assert.Equal(titre, FermerFenetre(titre, Sub() F.Ellipse_Click(Nothing, Nothing), "Cancel"))
+        Dim chemin As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Ixsato\Ellipse II.exe")
+        FermerFenetre(titre, Sub() F.Ellipse_Click(Nothing, Nothing), "Open", chemin)
+        Assert.True(Attendre(Function() Compagnons().Any()))
+        For Each p In Compagnons() : p.Kill() : Next
+    End Sub
+
     <Fact> Sub Ixsato_lance_le_compagnon_ou_previent()
         CompagnonLanceOuPrevient(AddressOf F.EllipseToolStripMenuItem.PerformClick)
     End Sub

@@ -116,16 +116,15 @@ Public Class principale
         Call Shell("PlanTaguchi.exe", vbNormalFocus)
         Exit Sub
 L0:
-        Dim nom_fich As String = "", nom_exe As String
+        Dim nom_fich As String = ""
         OpenFileDialog1.Title = "Ficher ""PlanTaguchi.exe"" introuvable, préciser le chemin"
         OpenFileDialog1.Filter = "(*.exe)|*.exe"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName <> "" Then
 
             nom_fich = OpenFileDialog1.FileName
             If nom_fich <> "" Then
-                nom_exe = extrait_nom_fichier(nom_fich)
-                Call Shell(nom_exe, vbNormalFocus)
+                Call Shell(nom_fich, vbNormalFocus)
             End If
         End If
     End Sub
@@ -140,13 +139,14 @@ L0:
         Dim a As Double
         Dim b As Double
         Dim y As Double
+        Static amorce As Boolean
 
         'Calcul d'une valeur aléatoire à distribution normale
         Do While Math.Abs(r) > 3
-            Randomize()
+            If Not amorce Then Randomize() : amorce = True
             a = Rnd()
             b = Rnd()
-            r = Math.Sqrt(-2 * Math.Log(a)) * Math.Cos(360 * b)
+            r = Math.Sqrt(-2 * Math.Log(a)) * Math.Cos(2 * Math.PI * b)
         Loop
         y = r * ecartype
         gauss = y
