@@ -108,6 +108,25 @@ Public Class PeintureTests
         Next
     End Sub
 
+    ' Moyennes d'interaction, loi F et ajustement du modèle, sur lesquels repose l'analyse.
+    <Fact> Sub Analyse_interactions_loi_F_et_plan_sature()
+        Peinture.GLOBAL.table = 8 : Peinture.GLOBAL.Nb_colonne = 7
+        Peinture.GLOBAL.init_plandexp()
+        For k As Integer = 1 To 8
+            Peinture.GLOBAL.Calc_result(k).Moy = k + 0.25
+        Next
+        Peinture.GLOBAL.calcul_interaction(1, 1, 2)
+        Assert.Equal(1.75, Peinture.GLOBAL.Moy_interactions(1, 1), 9)
+        ' F sous 1 : le seuil reste une probabilité (Paulson, puis loi normale symétrique).
+        Assert.InRange(Peinture.statistique.LoiF(0.2, 10, 30), 0.0057, 0.0059)
+        ' Plan saturé (8 essais, 7 colonnes, une répétition) : pas de résidu, s2 nul et R2 ajusté 1.
+        Peinture.GLOBAL.X_lig = 8 : Peinture.GLOBAL.X_col = 7 : Peinture.GLOBAL.Répétition = 1
+        Peinture.GLOBAL.x = New Double(7, 8) {} : Peinture.GLOBAL.coeft = New Double(7) {}
+        Peinture.GLOBAL.Result_essais(1, 1) = 2
+        Peinture.matriciel.Calcul_vecteurs_variance()
+        Assert.Equal({0.0, 1.0}, {Peinture.GLOBAL.s2, Peinture.GLOBAL.R2ajust})
+    End Sub
+
     <Fact> Sub Mise_en_situation()
         Ecran.MenuSituation.PerformClick()
         Dim s As Peinture.Situation = Peinture.My.MyProject.Forms.Situation

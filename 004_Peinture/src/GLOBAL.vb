@@ -199,7 +199,7 @@ Module [GLOBAL]
         Dim Cont, i, j As Short
         Dim Position_Numrep(20, 20) As Short
         Dim Sommerep_numrep(4, 4) As Short
-        Dim SommeNumRep(20) As Short
+        Dim SommeNumRep(20) As Double
         'Initialiser les moyennes-var-... d'interactions en calculant les interactions pour les interactions possibles 
         Select Case table
             Case 4
@@ -405,9 +405,9 @@ Module [GLOBAL]
         der_row = ligne
         der_col = colonne
         If KeyAscii = 8 Then If Chain <> "" Then Chain = Left(Chain, Len(Chain) - 1)
-        If KeyAscii = 46 And Mid(Str(Val("1.1")), 2, 1) = "," Then KeyAscii = 44 ' Gestion des virgules
-        ' Accepted codes are digits 48 to 57, plus (43), minus (45) and point (46).
-        If KeyAscii < 58 And KeyAscii > 47 Or KeyAscii = 43 Or KeyAscii = 45 Or KeyAscii = 46 Then
+        If KeyAscii = 46 And Mid(CStr(1.1), 2, 1) = "," Then KeyAscii = 44 ' Gestion des virgules
+        ' Accepted codes are digits 48 to 57, plus (43), minus (45), point (46) and comma (44).
+        If KeyAscii < 58 And KeyAscii > 47 Or KeyAscii = 43 Or KeyAscii = 45 Or KeyAscii = 46 Or KeyAscii = 44 Then
             Chain = Chain & Chr(CInt(KeyAscii))
         End If
         Construit_nb = Chain

@@ -86,6 +86,7 @@ Module matriciel
             Next iess
         Next i
 On Error GoTo Erreur_division
+        If (X_lig * Répétition) - X_col - 1 = 0 Then Err.Raise(11)
 
         If SCTot <> 0 Then
             R2 = SCRes / SCTot

@@ -67,16 +67,17 @@ Module Module1
 
         Dim res As Double
         Dim a, b As Double
+        Static amorce As Boolean
 
         ' Starts above 3 so the loop runs at least once. Draws outside ±3 are rejected, so the
         ' result stays within ±3 * ecartype.
         res = 5
 
         Do Until (Math.Abs(res) <= 3)
-            Randomize()
+            If Not amorce Then Randomize() : amorce = True
             a = Rnd()
             b = Rnd()
-            res = Math.Sqrt(-2 * Math.Log(a)) * Math.Cos(360 * b)
+            res = Math.Sqrt(-2 * Math.Log(a)) * Math.Cos(2 * Math.PI * b)
         Loop
 
         gauss = res * ecartype

@@ -31,7 +31,7 @@ L0:
         Dim f As String = ""
         OpenFileDialog1.Title = "Ficher ""Peinture1.rtf"" introuvable, préciser le chemin"
         OpenFileDialog1.Filter = "(*.rtf)|*.rtf"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' An empty name means no file was chosen; the text box keeps what it already showed.
         If OpenFileDialog1.FileName = "" Then Exit Sub
         f = OpenFileDialog1.FileName
@@ -51,7 +51,7 @@ L0:
         Dim f As String = ""
         OpenFileDialog1.Title = "Ficher ""Peinture2.rtf"" introuvable, préciser le chemin"
         OpenFileDialog1.Filter = "(*.rtf)|*.rtf"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName = "" Then Exit Sub
         f = OpenFileDialog1.FileName
         If f <> "" Then
@@ -68,7 +68,7 @@ L0:
         Dim f As String = ""
         OpenFileDialog1.Title = "Ficher ""Peinture3.rtf"" introuvable, préciser le chemin"
         OpenFileDialog1.Filter = "(*.rtf)|*.rtf"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName = "" Then Exit Sub
         f = OpenFileDialog1.FileName
         If f <> "" Then

@@ -24,6 +24,7 @@ Module statistique
 
     Function LoiNormale(ByRef u) As Double
         'Cette fonction donne la valeur du seuil de significativité associée à une valeur de u de la loi normale 
+        If u < 0 Then Return 1 - LoiNormale(-u)
         Dim p As Double = 1 / (1 + 0.2316419 * u)
         Dim epe As Double = 1 / Math.Sqrt(2 * pi) * Math.Exp(-0.5 * u ^ 2)
         LoiNormale = 1 - epe * (0.31938153 * p - 0.356563782 * p ^ 2 + 1.781477937 * p ^ 3 - 1.821255978 * p ^ 4 + 1.330274429 * p ^ 5)
