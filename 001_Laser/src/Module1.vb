@@ -73,13 +73,14 @@ Module Module1
         ' 'ecartype = écart type pour avoir une autre distribution
         Dim x1, x2 As Object
         Dim y1 As Double
+        Static amorce As Boolean
         ' Starting above 3 forces at least one draw.
         y1 = 5
         Do While Math.Abs(y1) > 3
-            Randomize()
+            If Not amorce Then Randomize() : amorce = True
             x1 = Rnd()
             x2 = Rnd()
-            y1 = Math.Sqrt(-2 * Math.Log(x1)) * Math.Cos(360 * x2)
+            y1 = Math.Sqrt(-2 * Math.Log(x1)) * Math.Cos(2 * Math.PI * x2)
         Loop
         gauss = y1 * ecartype
     End Function

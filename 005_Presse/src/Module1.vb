@@ -40,9 +40,10 @@ Module Module1
     ''' </summary>
     Function gauss(ByVal ecartype As Double) As Double
         Dim res As Double = 5
+        Static amorce As Boolean
         Do Until Math.Abs(res) <= 3
-            Randomize()
-            res = Math.Sqrt(-2 * Math.Log(Rnd())) * Math.Cos(360 * Rnd())
+            If Not amorce Then Randomize() : amorce = True
+            res = Math.Sqrt(-2 * Math.Log(Rnd())) * Math.Cos(2 * Math.PI * Rnd())
         Loop
         gauss = res * ecartype
     End Function
