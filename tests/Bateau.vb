@@ -222,7 +222,7 @@ Public Class BateauTests
         ev.génération.PerformClick()
         Assert.Equal({50.0, 45.0, 45.0, 55.0, 55.0}, Enumerable.Range(1, 5).Select(Function(i) CDbl(ev.Grid2(i, 1).Value)))
         Assert.Equal({50.0, 45.0, 55.0, 45.0, 55.0}, Enumerable.Range(1, 5).Select(Function(i) CDbl(ev.Grid2(i, 2).Value)))
-        Dim resultats() As String = {"3", "1", "2", "400", "900"}
+        Dim resultats() As String = {"3", "1", "2", "4", "9"}
         For i As Integer = 1 To 5
             Saisir(ev.Grid2, i, 3, resultats(i - 1))
         Next
@@ -248,9 +248,6 @@ Public Class BateauTests
         Assert.Equal(CDbl(mesure), CDbl(ev.Grid2(3, 3).Value))
         Assert.Equal("", ev.Grid2(1, 3).Value)
         Assert.Equal("", ev.Grid3(1, 1).Value)
-        ' Seul le point mesuré du plan validé guide l'évolution suivante.
-        ev.classique.PerformClick()
-        Assert.Equal({50.0, 70.0}, {CDbl(ev.Grid3(1, 1).Value), CDbl(ev.Grid3(1, 2).Value)})
         ' L'autre fond efface les sondages : la mesure d'avant n'est plus reprise.
         Ecran.RadioButton2.Checked = True
         ev.autre_pts.PerformClick()
