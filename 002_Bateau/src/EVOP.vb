@@ -79,8 +79,6 @@ Public Class EVOP
         End With
 
 
-        Grid1.Columns.Item(2).Width = 60
-
         'explanation du choix :
         'Bravo : indices : on a trouvé un meilleur point que W dans la direction (2,3). A l’itération suivante, pour avoir un max, comme la sensibilité en X est 8x plus faible qu’en Y, on va donc multiplier X par le coefficient 8 pour compenser et avoir aussi un point max en X. On a donc un procédé simple pour arriver à converger rapidement, sans descendre dans les détails comme avec les droites de Herzberg et le simplexe.
         'Notez le choix N, B pour 2ème moins bon et meilleur
@@ -91,7 +89,6 @@ Public Class EVOP
         With Grid2
             ' One header row plus the five points. The columns are N°, X, Y, result and rank.
             .Redim(6, 5)
-            .FixedRows = 1
             .FixedRows = 1
             Grid2(0, 0) = New SourceGrid.Cells.ColumnHeader("N°")
             Grid2(0, 1) = New SourceGrid.Cells.ColumnHeader("X")
@@ -128,7 +125,6 @@ Public Class EVOP
 
         With Grid3
             .Redim(6, 4)
-            .FixedRows = 1
             .FixedRows = 1
             .ForeColor = Color.LightGreen
             .BackColor = Color.LightSkyBlue
@@ -212,7 +208,6 @@ Public Class EVOP
         Dim indice_min As Double
         Dim indice_max As Double
         Dim min, max As Double
-        Dim Ch As Char
         With evop1
             For i = 1 To 5
                 ' Val gives 0 for an empty or non-numeric cell, so a result not yet typed counts
@@ -259,8 +254,6 @@ Public Class EVOP
     Private Sub Controllerperso_EditEnded(ByVal sender As SourceGrid.CellContext, ByVal e As EventArgs) Handles Controllerperso.EditEnded
         ' A chaque saisie d'une valeur dans Grid2 ( colonne 3) , on interprete et on affiche le résultat
         On Error Resume Next
-        Dim Ch As Char
-        Ch = sender.Value
         With Grid2
             Dim i, j As Int16
             j = sender.Position.Column
@@ -398,8 +391,6 @@ Public Class EVOP
 
     Sub class_contract(ByVal Vclassique As Boolean)
         'insiste pour voir seulement les essais qui ont été réalisés
-        Dim XB(evop1.k) As Double
-        Dim Xw(evop1.k) As Double
         Dim ok As Boolean
         Dim i, j, l As Int16
         trier()
@@ -472,8 +463,6 @@ Public Class EVOP
     End Sub
 
     Private Sub autre_pts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles autre_pts.Click
-        Dim XB(evop1.k) As Double
-        Dim Xw(evop1.k) As Double
         Dim ok As Boolean
         Dim i, j, l As Int16
         trier()

@@ -35,13 +35,6 @@ Public Class Simplexe
         ReDim essais_tries(simp.k + 1, simp.k + 1)
         ReDim nouve_essais(simp.k + 1, simp.k + 1)
 
-        simp.k = 2
-        ReDim simp.départ(simp.k)
-        ReDim simp.pas(simp.k)
-        ReDim simp.essais(simp.k + 1, simp.k + 1)
-        ReDim essais_tries(simp.k + 1, simp.k + 1)
-        ReDim nouve_essais(simp.k + 1, simp.k + 1)
-
         evop1.k = 2
         ReDim evop1.départ(simp.k)
         ReDim evop1.pas(simp.k)
@@ -164,33 +157,11 @@ Public Class Simplexe
 
     Private Sub dessine_point(sender As Object, e As PaintEventArgs) Handles zone.Paint
         Dim Graph As Graphics
-        Dim f As Font = New Font("Arial", 10)
         Dim f_petit As Font = New Font("Arial", 9)
-        Dim f_gros As Font = New Font("Arial", 12, FontStyle.Bold)
         Dim Br As SolidBrush = New SolidBrush(Color.Black)
         Dim Br_R As SolidBrush = New SolidBrush(Color.Red)
-        Dim Brr As SolidBrush = New SolidBrush(Color.LightGreen)
-        Dim Br_V As SolidBrush = New SolidBrush(Color.OrangeRed)
-        Dim Br_O As SolidBrush = New SolidBrush(Color.Orange)
-        Dim Br_B As SolidBrush = New SolidBrush(Color.Blue)
-        Dim Br_M As SolidBrush = New SolidBrush(Color.Magenta)
-        Dim Br_ = New SolidBrush(Color.Bisque)
         Dim format As New StringFormat()
-        Dim format2 As New StringFormat()
         Graph = e.Graphics
-        Dim Newpen As New Pen(Color.Blue)
-        Dim Newpenr = New Pen(Color.Blue)
-        Dim Newpenv As New Pen(Color.Green)
-        Dim Newpen_ligne As New Pen(Color.Red)
-        Dim Newpen_R As New Pen(Color.OrangeRed)
-        Dim Newpen_select As New Pen(Color.Red)
-        Dim Newpen_N As New Pen(Color.Black)
-        Dim newpen_M As New Pen(Color.Magenta)
-        Dim newpen_B As New Pen(Color.Blue)
-        newpen_B.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
-        Newpen_select.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
-        Newpen_select.Width = 2
-        newpen_M.Width = 2
         Dim x1, y1 As Integer
         Dim txt As String
         For i = 1 To nb
