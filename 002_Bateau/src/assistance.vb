@@ -14,11 +14,11 @@ Public Class assistance
 
     Sub affiche_données()
         '------------donnée 
-        Dim Style_Widget0 As New DataGridViewCellStyle()
-        Dim Style_Widget1 As New DataGridViewCellStyle()
-        Style_Widget0.BackColor = Color.LightGray
-        Style_Widget1.BackColor = Color.LightCyan
-        Style_Widget1.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Dim style_label As New DataGridViewCellStyle()
+        Dim style_données As New DataGridViewCellStyle()
+        style_label.BackColor = Color.LightGray
+        style_données.BackColor = Color.LightCyan
+        style_données.Alignment = DataGridViewContentAlignment.MiddleCenter
         With Grid1
             .ColumnCount = 3
             .RowCount = 2
@@ -32,19 +32,19 @@ Public Class assistance
             Grid1(0, 0).Value = "Point de départ"
             .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
             .Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
-            Grid1(0, 0).Style = Style_Widget0
-            Grid1(0, 1).Style = Style_Widget0
+            Grid1(0, 0).Style = style_label
+            Grid1(0, 1).Style = style_label
             .Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
             .Columns(0).ReadOnly = True
             Grid1(1, 0).Value = ""
-            Grid1(1, 0).Style = Style_Widget1
+            Grid1(1, 0).Style = style_données
             Grid1(2, 0).Value = ""
-            Grid1(2, 0).Style = Style_Widget1
+            Grid1(2, 0).Style = style_données
             Grid1(0, 1).Value = "Pas du simplexe"
             Grid1(1, 1).Value = ""
-            Grid1(1, 1).Style = Style_Widget1
+            Grid1(1, 1).Style = style_données
             Grid1(2, 1).Value = ""
-            Grid1(2, 1).Style = Style_Widget1
+            Grid1(2, 1).Style = style_données
             .Columns(0).Width = 145
             .Rows(0).Height = 22
             .Columns(1).Width = 60
@@ -53,7 +53,6 @@ Public Class assistance
             .Height = 70
             .Width = 270
             .CurrentCell = Grid1(0, 0)
-            .Columns(2).Width = 60
         End With
         '------pour le simplexe 
         With Grid2
@@ -102,7 +101,6 @@ Public Class assistance
         '-----supplémentaire 
         With Grid3
             .Redim(4, 4)
-            .FixedRows = 1
             .FixedRows = 1
             Grid3(0, 0) = New ColumnHeader("N°")
             Grid3(0, 1) = New ColumnHeader("X")
@@ -227,11 +225,6 @@ Public Class assistance
     End Sub
     Private Sub Controllerperso_EditEnded(ByVal sender As CellContext, ByVal e As EventArgs) Handles Controllerperso.EditEnded
         On Error Resume Next
-        Dim changement, changement_2 As Char
-
-
-        changement = sender.Value
-        changement_2 = Grid2.Name
         Dim i As Int16 = sender.Position.Column
         Dim j As Int16 = sender.Position.Row
         ' Only the Résultat column triggers a re-ranking. Edits elsewhere return before
@@ -352,7 +345,7 @@ Public Class assistance
 
     End Sub
     Sub affiche_res(nouv As Double())
-        Dim i, j, k1, k2 As Int16
+        Dim i, j As Int16
         With Grid3
             ' The k kept points go to rows 1..k with their known results. The proposed point goes
             ' in row k+1 and has no result yet.
@@ -433,7 +426,7 @@ Public Class assistance
         Dim novo(simp.k) As Double
         Dim imaged(simp.k) As Double
         Dim i, j As Int16
-        Dim barou As Double
+        Dim save As Double
 
         trier()
         'permutation 
@@ -441,9 +434,9 @@ Public Class assistance
             ' Swapping rows k-1 and k makes the second-worst point (N) the one reflected, and the
             ' worst (W) joins the centroid.
             For j = 0 To .k + 1
-                barou = essais_tries(.k - 1, j)
+                save = essais_tries(.k - 1, j)
                 essais_tries(.k - 1, j) = essais_tries(.k, j)
-                essais_tries(.k, j) = barou
+                essais_tries(.k, j) = save
             Next
             For j = 1 To simp.k
                 best(j) = 0
