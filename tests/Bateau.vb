@@ -178,7 +178,7 @@ Public Class BateauTests
         Dim f = Fenetre3D(Of Bateau.fond_explore)()
         Assert.Equal({50.0F, 50.0F, CSng(p)}, {Surface(f)(25, 25, 0), Surface(f)(25, 25, 1), Surface(f)(25, 25, 2)})
         f.Invoke(Sub() f.Close())
-        Assert.True(Attendre(Function() Not trdBool1))
+        Assert.True(Attendre(Function() Not visu3D_ouverte))
         Dim n As Integer = nb
         Ecran.Mesure.PerformClick()
         Assert.Equal(n + 1, nb)
@@ -202,14 +202,14 @@ Public Class BateauTests
         F_Passe.Saisie.Text = "faux"
         Assert.Equal("Correction", FermerFenetre("Correction", AddressOf F_Passe.OK.PerformClick))
         Assert.True(F_Passe.Visible)
-        Assert.False(trdBool1)
+        Assert.False(visu3D_ouverte)
         F_Passe.Saisie.Text = mot
         F_Passe.OK.PerformClick()
         Assert.False(F_Passe.Visible)
         Dim f = Fenetre3D(Of Bateau.fond_correction)()
         Assert.InRange(Surface(f)(25, 25, 2), grille1(6, 6) - 1.5, grille1(6, 6) + 1.5)
         f.Invoke(Sub() f.Close())
-        Assert.True(Attendre(Function() Not trdBool1))
+        Assert.True(Attendre(Function() Not visu3D_ouverte))
     End Sub
 
     <Fact> Sub EVOP_plan_classement_evolution_et_validation()

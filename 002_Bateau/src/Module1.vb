@@ -133,8 +133,7 @@ Module Module1
     Public saumon As New SourceGrid.Cells.Views.Cell
     Public aquamarine As New SourceGrid.Cells.Views.Cell
     Private trd As System.Threading.Thread
-    Public trdBool1 As Boolean = False
-    Public trdBool2 As Boolean = False
+    Public visu3D_ouverte As Boolean = False
     Sub init()
 
         red.BackColor = Color.OrangeRed
@@ -291,9 +290,9 @@ Module Module1
     ''' does not keep the process alive at exit.
     ''' </summary>
     Sub visu3Dfond()
-        ' trdBool1 is shared with visu3Dcorrection, so only one of the two 3D windows opens at a
-        ' time.
-        If trdBool1 = False Then
+        ' visu3D_ouverte is shared with visu3Dcorrection, so only one of the two 3D windows opens
+        ' at a time.
+        If visu3D_ouverte = False Then
             trd = New System.Threading.Thread(AddressOf ThreadTask1)
             trd.IsBackground = True
             trd.Start()
@@ -304,24 +303,24 @@ Module Module1
     ''' flag cleared.
     ''' </summary>
     Private Sub ThreadTask1()
-        trdBool1 = True
+        visu3D_ouverte = True
         Dim f_visu As New fond_explore
         f_visu.ShowDialog()
         f_visu.Close()
-        trdBool1 = False
+        visu3D_ouverte = False
     End Sub
     Sub visu3Dcorrection()
-        If trdBool1 = False Then
+        If visu3D_ouverte = False Then
             trd = New System.Threading.Thread(AddressOf ThreadTask2)
             trd.IsBackground = True
             trd.Start()
         End If
     End Sub
     Private Sub ThreadTask2()
-        trdBool1 = True
+        visu3D_ouverte = True
         Dim f_visu As New fond_correction
         f_visu.ShowDialog()
         f_visu.Close()
-        trdBool1 = False
+        visu3D_ouverte = False
     End Sub
 End Module
