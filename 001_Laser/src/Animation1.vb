@@ -27,13 +27,6 @@ Public Class Animation1
         n = n + "SIMDI SUITE PE"
         projet.path_data = n
 
-        projet.path_installation = Application.StartupPath
-        n = Application.UserAppDataPath
-        i = InStr(n, "\SIMDI")
-        n = n.Remove(i)
-        n = n + "SIMDI SUITE PE"
-        projet.path_data = n
-
         En_Marche.Enabled = False
         Class_protect.testlicence()
         défocalisation = 0
@@ -101,7 +94,7 @@ Public Class Animation1
 
     Private Sub Ellipse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ellipse.Click
         On Error GoTo localError
-        Dim j As String
+        Dim j As Integer
         Dim N As String = Application.StartupPath
         ' If the folder is absent, the path becomes relative and a failed start falls to
         ' localError.
@@ -111,7 +104,7 @@ Public Class Animation1
         Process.Start(N)
         Exit Sub
 localError:
-        MsgBox("Le fichier Ellipse II.exe est introuvable, lancer directement ce fichier depuis le menu démarrer de Windows", 48, "Fichier introuvable")
+        MsgBox("Le fichier Ellipse II.exe est introuvable, lancer directement ce fichier depuis le menu démarrer de Windows", MsgBoxStyle.Exclamation, "Fichier introuvable")
 
     End Sub
 

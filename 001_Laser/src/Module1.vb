@@ -89,7 +89,7 @@ Module Module1
         ' 'énergie de soudage nécessaire pour atteindre une profondeur de 1.8 mm
         ' 'rapport entre la puissance et la profondeur de 70% pour être apte à la fusion.( voir web site "L'art du soudage" pour en savoir plus)
         ' ' calcul de la profondeur en fonction de la défocalisation , la puissance et la vitesse voir le web site"L'art et la technique du soudage laser"
-        Dim DéfocaFin, DéfocaDeb, puissanceModif, Vitessemodif, pi As Double
+        Dim DéfocaFin, DéfocaDeb, puissanceModif, Vitessemodif As Double
         If défocalisation > 2.24 Then
             ' Defocus above 2.24 is mirrored back about 2.24, so 2.5 becomes 1.98.
             DéfocaFin = 2.24 - (défocalisation - 2.24)
@@ -101,7 +101,6 @@ Module Module1
         Else
             puissanceModif = Puissance
         End If
-        pi = 4 * Math.Atan(1)  'Définition de pi
 
         ' Speed is offset by 1.5, so with zero defocus, power and speed the depth is 731 + 90 - 90
         ' = 731.
