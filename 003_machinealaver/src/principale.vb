@@ -315,7 +315,7 @@ L0:
     End Sub
 
     Private Sub EllipseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EllipseToolStripMenuItem.Click
-        Dim chem As String, pos As String
+        Dim chem As String, pos As Integer
 
         On Error GoTo L0
         chem = Application.StartupPath
