@@ -169,7 +169,7 @@ Module Module1
 
     Function Calcul() As Double
 
-        Dim invRO, invAlpha, Alpha As Double
+        Dim invRO, Alpha As Double
 
         ' Alpha is pi, so the sine input runs from -pi/2 to +pi/2 as Diluant goes from 10 to 40.
         Alpha = 4 * Math.Atan(1)
