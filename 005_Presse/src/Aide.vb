@@ -56,10 +56,9 @@ Friend Class Aide
     End Sub
 
     Private Sub Aide_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim FileName As Object
+        Dim FileName As String
         Dim chemin As String = ""
 
-        'UPGRADE_WARNING: Couldn't resolve default property of object FileName. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         On Error GoTo L0
 
         ' The relative path depends on the current directory. Any failure jumps to L0.
@@ -78,7 +77,7 @@ L0:
         If chemin <> "" Then
             ' Loads the value extrait_nom_fichier returns, not the chosen path itself.
             FileName = Module1.extrait_nom_fichier(chemin)
-            Texte.LoadFile(CStr(FileName))
+            Texte.LoadFile(FileName)
         End If
     End Sub
     'UPGRADE_WARNING: Event Quitter.Popup may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
