@@ -13,7 +13,7 @@ Partial Class Animation
 		Me.components = New System.ComponentModel.Container
 		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Animation))
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
-		Me.ec_couleur = New System.Windows.Forms.Label
+		Me.ec_retrait = New System.Windows.Forms.Label
 		Me.Label19 = New System.Windows.Forms.Label
 		Me.Label16 = New System.Windows.Forms.Label
 		Me.Label14 = New System.Windows.Forms.Label
@@ -84,20 +84,20 @@ Partial Class Animation
 		CType(Me.NumericEdit, System.ComponentModel.ISupportInitialize).BeginInit()
 		Me.SuspendLayout()
 		'
-		'ec_couleur
+		'ec_retrait
 		'
-		Me.ec_couleur.BackColor = System.Drawing.Color.FromARGB(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-		Me.ec_couleur.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-		Me.ec_couleur.Cursor = System.Windows.Forms.Cursors.Default
-		Me.ec_couleur.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.ec_couleur.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.ec_couleur.Location = New System.Drawing.Point(54, 369)
-		Me.ec_couleur.Name = "ec_couleur"
-		Me.ec_couleur.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.ec_couleur.Size = New System.Drawing.Size(109, 35)
-		Me.ec_couleur.TabIndex = 27
-		Me.ec_couleur.TextAlign = System.Drawing.ContentAlignment.TopCenter
-		Me.ToolTip1.SetToolTip(Me.ec_couleur, "Affichage du pourcentage de retrait obtenue")
+		Me.ec_retrait.BackColor = System.Drawing.Color.FromARGB(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.ec_retrait.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.ec_retrait.Cursor = System.Windows.Forms.Cursors.Default
+		Me.ec_retrait.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.ec_retrait.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.ec_retrait.Location = New System.Drawing.Point(54, 369)
+		Me.ec_retrait.Name = "ec_retrait"
+		Me.ec_retrait.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.ec_retrait.Size = New System.Drawing.Size(109, 35)
+		Me.ec_retrait.TabIndex = 27
+		Me.ec_retrait.TextAlign = System.Drawing.ContentAlignment.TopCenter
+		Me.ToolTip1.SetToolTip(Me.ec_retrait, "Affichage du pourcentage de retrait obtenue")
 		'
 		'Label19
 		'
@@ -699,7 +699,7 @@ Partial Class Animation
 		Me.Controls.Add(Me.Label1)
 		Me.Controls.Add(Me.Label2)
 		Me.Controls.Add(Me.Marche)
-		Me.Controls.Add(Me.ec_couleur)
+		Me.Controls.Add(Me.ec_retrait)
 		Me.Controls.Add(Me.Vis2b)
 		Me.Controls.Add(Me.Label19)
 		Me.Controls.Add(Me.AffG)
@@ -758,7 +758,7 @@ Partial Class Animation
 #End Region 
 	Public ToolTip1 As System.Windows.Forms.ToolTip
 	Public WithEvents Horloge As System.Windows.Forms.Timer
-	Public WithEvents ec_couleur As System.Windows.Forms.Label
+	Public WithEvents ec_retrait As System.Windows.Forms.Label
 	Public WithEvents Vis2b As System.Windows.Forms.PictureBox
 	Public WithEvents Label19 As System.Windows.Forms.Label
 	Public WithEvents AffG As System.Windows.Forms.Label

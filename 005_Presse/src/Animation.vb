@@ -56,7 +56,7 @@ Friend Class Animation
     End Sub
     Public Sub ellipse_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ellipse.Click
         On Error GoTo L0
-        Dim Path As String, str_pos As String
+        Dim Path As String, str_pos As Integer
         Path = Application.StartupPath
         ' For "C:\Prog\SIMDI Plans d'experiences", InStr gives 8 and Remove(8) leaves "C:\Prog\".
         ' Any failure, including Process.Start, jumps to the message at L0.
@@ -119,7 +119,7 @@ L0:
             cmdE.Enabled = False
             CmdF.Enabled = False
             CmdG.Enabled = False
-            ec_couleur.Text = ""
+            ec_retrait.Text = ""
             Marche.Enabled = False
             Moule1.Visible = False
             Moule2.Visible = True
@@ -168,8 +168,7 @@ L0:
             t = 0
             Calcul()
 
-            ec_couleur.Text = Format(retrait, "00.00") + "%"
-            CmdA.Enabled = False
+            ec_retrait.Text = Format(retrait, "00.00") + "%"
             CmdA.Enabled = True
             cmdB.Enabled = True
             CmdC.Enabled = True
