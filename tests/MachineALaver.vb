@@ -90,8 +90,9 @@ Public Class MachineALaverTests
         Assert.Equal(Int(b), SansBruit(2))
         Agitation = 3 : Temps1 = 60 : Temps2 = 20 : Conc_grais = 1 : Matiere = 1 : Magnetisme = 0
         Assert.Equal(1.0, SansBruit(1))
+        dispersion = 1
         Assert.Equal("01", Appeler(F, "Calcul"))
-        Agitation = 2 : Rotation = 2 : Temps1 = 40 : Temps2 = 40 : Conc_grais = 3 : Matiere = 2 : Magnetisme = 20
+        Agitation = 2 : Rotation = 2 : Temps1 = 40 : Temps2 = 40 : Conc_grais = 3 : Matiere = 2 : Magnetisme = 20 : dispersion = 2
     End Sub
 
     <Fact> Sub Gauss_reste_dans_trois_ecarts_types()
